@@ -16,7 +16,7 @@ Partial Public Class _resultentry
     Public mUserPanel As String
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Session("Login") = False Then
-            Session.Add("mLastLink", "subjects.aspx")
+            Session.Add("mLastLink", "resultentry.aspx")
             Response.Redirect("Login.aspx")
         End If
         mUserPanel = objDataClass.DynamicMenuList(Session("Login"))
