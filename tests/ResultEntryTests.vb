@@ -23,6 +23,11 @@ Public Class ResultEntryTests
         Browser.Post("DropSearch", "StdRgnNo", "TxtSearch", mRgnNo, "cmdFilter", "Filter")
     End Sub
 
+    Private Shared Sub SelectFirst(ByVal Browser As Site, ByVal mRgnNo As String)
+        Search(Browser, mRgnNo)
+        Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Select$0")
+    End Sub
+
     <Fact>
     Public Sub SignIn_RedirectsRefusesAndReachesTheForm()
         Dim Browser As New Site
@@ -90,8 +95,7 @@ Public Class ResultEntryTests
         Dim Browser As Site = SignedIn()
         Insert(Browser, "Before", "U-" & Run, "10", "10", "10", "10")
         Dim Code As String = Stored("U-" & Run).Rows(0)("ResCode")
-        Search(Browser, "U-" & Run)
-        Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Select$0")
+        SelectFirst(Browser, "U-" & Run)
         Assert.Equal({Code, "Before"}, {Browser.Fields()("TextBox1"), Browser.Fields()("TextBox2")})
         Assert.Contains("name=""cmdSubmit"" value=""Update""", Browser.Html)
         Assert.Contains("name=""cmdDelete""", Browser.Html)
@@ -99,8 +103,7 @@ Public Class ResultEntryTests
         Assert.Equal("Update Successfully", Browser.Message())
         Dim Row As DataRow = Stored("U-" & Run).Rows(0)
         Assert.Equal({"After", 60D, 80D}, {Row("StdName"), Row("Total01"), Row("StdTotal")})
-        Search(Browser, "U-" & Run)
-        Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Select$0")
+        SelectFirst(Browser, "U-" & Run)
         Browser.Post("cmdDelete", "Delete")
         Assert.Equal("Delete Successfully", Browser.Message())
         Assert.Equal(0, Stored("U-" & Run).Rows.Count)
@@ -110,8 +113,7 @@ Public Class ResultEntryTests
     Public Sub Reset_EmptiesTheForm_AndCloseHidesTheGrid()
         Dim Browser As Site = SignedIn()
         Insert(Browser, "Reset", "R-" & Run, "1", "1", "1", "1")
-        Search(Browser, "R-" & Run)
-        Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Select$0")
+        SelectFirst(Browser, "R-" & Run)
         Browser.Post("cmdReset", "Reset")
         Assert.Equal({"", ""}, {Browser.Fields()("TextBox1"), Browser.Fields()("TextBox2")})
         Assert.Contains("name=""cmdSubmit"" value=""Insert""", Browser.Html)

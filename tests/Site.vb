@@ -10,7 +10,6 @@ Public Class Site
     Private ReadOnly Client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False})
     Public Html As String
     Public Page As String
-    Public Status As HttpStatusCode
     Public Location As String
 
     Public Sub Open(ByVal mPage As String)
@@ -27,9 +26,8 @@ Public Class Site
     End Sub
 
     Private Sub Receive(ByVal Response As HttpResponseMessage)
-        Status = Response.StatusCode
         Html = Response.Content.ReadAsStringAsync().Result
-        If Status = HttpStatusCode.Found Then
+        If Response.StatusCode = HttpStatusCode.Found Then
             Location = Response.Headers.Location.ToString
             Open(Location.TrimStart("/"c))
         End If
