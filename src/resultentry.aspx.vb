@@ -6,9 +6,9 @@ Partial Public Class _resultentry
     Dim SqlInf As String
     Dim MySqlCmd As MySqlCommand
     Dim objDataClass As New myDataClass
-    Private Shared mSort, mOrder As String
-    Private Shared MyDataView, MyComboDataView As DataView
-    Private Shared MyErrno As Integer
+    Private mSort, mOrder As String
+    Private MyDataView, MyComboDataView As DataView
+    Private MyErrno As Integer
     'User Type
     Public mpassUserType As String
     Public mPassUserCode As String
@@ -37,6 +37,14 @@ Partial Public Class _resultentry
         mpassUserType = Session("mpassUserType")
         mPassUserCode = Session("mPassUserCode")
         mpassUesrName = Session("mpassUesrName")
+        mSort = Session("mSort")
+        mOrder = Session("mOrder")
+        MyDataView = Session("MyDataView")
+    End Sub
+    Protected Sub Page_PreRender(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PreRender
+        Session("mSort") = mSort
+        Session("mOrder") = mOrder
+        Session("MyDataView") = MyDataView
     End Sub
     Private Sub Combo_Populate()
         Dim mYear, ic, iSelected As Integer
@@ -133,6 +141,7 @@ Partial Public Class _resultentry
             UpdateStatus = True
         Catch ex As Exception
             UpdateStatus = False
+            lblMsg.Text = "Duplicate Checking Operation - Error:" & Err.Description
         End Try
     End Function
 
@@ -320,6 +329,7 @@ Partial Public Class _resultentry
             MyDataReader.Close()
             objDataClass.db.Close()
         Catch ex As Exception
+            objDataClass.db.Close()
             lblMsg.Text = "Record Searching Operation -  Error" & Err.Description
         End Try
     End Sub

@@ -84,6 +84,7 @@ Public Class ResultEntryTests
         Browser.Post("TxtSearch", "S-" & Run, "cmdFilter", "Filter")
         Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Sort$StdName")
         Assert.Equal({"Name003", "Name006", "Name009", "Name101"}, Browser.GridRows().Select(Function(r) r(1)).Take(4))
+        SignedIn().Post("Drop01", "1990", "cmdSearch", "Search")
         Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Sort$StdName")
         Assert.Equal("Name211", Browser.GridRows()(0)(1))
         Browser.Post("__EVENTTARGET", "GV", "__EVENTARGUMENT", "Page$2")
