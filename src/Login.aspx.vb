@@ -27,6 +27,7 @@ Partial Public Class _Login
             MyDataReader.Close()
             objDataClass.db.Close()
         Catch ex As Exception
+            objDataClass.db.Close()
             lblMsg.Text = "Login Error : " & Err.Description
         End Try
         If Session("Login") = True Then
