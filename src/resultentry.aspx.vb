@@ -47,12 +47,10 @@ Partial Public Class _resultentry
         Session("MyDataView") = MyDataView
     End Sub
     Private Sub Combo_Populate()
-        Dim mYear, ic, iSelected As Integer
+        Dim ic As Integer
         Try
-            mYear = 1990
-            iSelected = 2050
-            For ic = mYear To iSelected
-                Drop01.Items.Add(Mid(Trim(Str(ic)), 1, 4))
+            For ic = 1990 To 2050
+                Drop01.Items.Add(ic)
             Next
             Drop01.Text = Today.Year
             SqlInf = "Select ClassCode, ClassDesc from classmast"
